@@ -43,6 +43,31 @@ Partial Friend NotInheritable Class AppSettings
             Return defaultInstance
         End Get
     End Property
+
+    ''' <summary>
+    ''' The session id that SelectionForm puts in every command it sends.
+    ''' </summary>
+    <Global.System.Configuration.UserScopedSettingAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("1")> _
+    Public Property SessionId() As Integer
+        Get
+            Return CType(Me("SessionId"), Integer)
+        End Get
+        Set
+            Me("SessionId") = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The address that the device search sends its query to (App.config).
+    ''' </summary>
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+     Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")> _
+    Public ReadOnly Property DeviceAddress() As String
+        Get
+            Return CType(Me("DeviceAddress"), String)
+        End Get
+    End Property
 End Class
 
 <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _

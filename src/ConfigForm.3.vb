@@ -50,7 +50,7 @@ Partial Friend Class ConfigForm
         xmlWriter.WriteStartElement(StringTable.GetString358())
         ' The main-window value is stored as its String conversion. On load it goes back through
         ' ApplyValue, so that method has to accept whatever text this conversion produces.
-        xmlWriter.WriteString(CType(B.AppSettings.MainForm.CurrentValue, String))
+        xmlWriter.WriteString(CType(My.Forms.MainForm.CurrentValue, String))
         xmlWriter.WriteEndElement()
 
         xmlWriter.WriteStartElement(StringTable.GetString359())
@@ -157,73 +157,73 @@ Partial Friend Class ConfigForm
     Private Sub CopyValue1(sender As Object, e As EventArgs)
         ' Shows the shared edit form, then puts this step's value in its text box. Every CopyValue
         ' handler writes to the same box, so the last click wins.
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox1.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox1.Text
     End Sub
 
     Private Sub CopyValue2(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox2.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox2.Text
     End Sub
 
     Private Sub CopyValue3(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox3.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox3.Text
     End Sub
 
     Private Sub CopyValue4(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox4.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox4.Text
     End Sub
 
     Private Sub CopyValue5(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox5.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox5.Text
     End Sub
 
     Private Sub CopyValue6(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox6.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox6.Text
     End Sub
 
     Private Sub CopyValue7(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox7.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox7.Text
     End Sub
 
     Private Sub CopyValue8(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox8.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox8.Text
     End Sub
 
     Private Sub CopyValue9(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox9.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox9.Text
     End Sub
 
     Private Sub CopyValue10(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox10.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox10.Text
     End Sub
 
     Private Sub CopyValue11(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox11.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox11.Text
     End Sub
 
     Private Sub CopyValue12(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox12.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox12.Text
     End Sub
 
     Private Sub CopyValue13(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox13.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox13.Text
     End Sub
 
     Private Sub CopyValue14(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ValueBox14.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ValueBox14.Text
     End Sub
 
     Private Sub HandleEmptyOne(sender As Object, e As EventArgs)
@@ -554,7 +554,7 @@ Partial Friend Class ConfigForm
             xmlReader5.ReadStartElement(StringTable.GetString358())
             ' The main window gets this value at once, before the remaining elements are read, so
             ' a failure further down does not undo it.
-            B.AppSettings.MainForm.ApplyValue(xmlReader5.ReadString())
+            My.Forms.MainForm.ApplyValue(xmlReader5.ReadString())
 
             xmlReader5.ReadEndElement()
 
@@ -666,38 +666,38 @@ Partial Friend Class ConfigForm
     ''' editor.
     ''' </summary>
     Private Sub CopyValue16(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ItemText1.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ItemText1.Text
     End Sub
 
     Private Sub CopyValue17(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ItemText2.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ItemText2.Text
     End Sub
 
     Private Sub CopyValue18(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ItemText3.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ItemText3.Text
     End Sub
 
     Private Sub CopyValue19(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ItemText4.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ItemText4.Text
     End Sub
 
     Private Sub CopyValue20(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ItemText5.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ItemText5.Text
     End Sub
 
     Private Sub CopyValue21(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ItemText6.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ItemText6.Text
     End Sub
 
     Private Sub CopyValue22(sender As Object, e As EventArgs)
-        B.AppSettings.EditForm.Show()
-        B.AppSettings.EditForm.ValueTextBox.Text = ItemText7.Text
+        My.Forms.EditForm.Show()
+        My.Forms.EditForm.ValueTextBox.Text = ItemText7.Text
     End Sub
 
 

@@ -50,12 +50,12 @@ Partial Class ConfigForm
 
             reader.ReadStartElement(StringTable.GetString337())
             firstValue = reader.ReadString()
-            cbBoxFirstFunction.Text = reader.ReadString()
+            AxisXCombo.Text = reader.ReadString()
             reader.ReadEndElement()
 
             reader.ReadStartElement(StringTable.GetString338())
             secondValue = reader.ReadString()
-            cbBoxSecondFunction.Text = reader.ReadString()
+            AxisYCombo.Text = reader.ReadString()
             reader.ReadEndElement()
 
             ' The last two elements are read and discarded. If one is missing, the Catch runs, but
@@ -78,70 +78,70 @@ Partial Class ConfigForm
         End Try
 
         'set default info screen on startup
-        PictureBox1.Visible = True
-        PictureBox2.Visible = False
-        PictureBox3.Visible = False
-        PictureBox4.Visible = False
-        PictureBox5.Visible = False
-        PictureBox6.Visible = False
-        PictureBox7.Visible = False
-        PictureBox8.Visible = False
-        PictureBox9.Visible = False
-        PictureBox10.Visible = False
-        PictureBox11.Visible = False
-        PictureBox12.Visible = False
-        PictureBox13.Visible = False
-        PictureBox14.Visible = False
-        PictureBox15.Visible = False
-        PictureBox16.Visible = False
-        PictureBox17.Visible = False
-        PictureBox18.Visible = False
-        PictureBox19.Visible = False
-        PictureBox20.Visible = False
-        PictureBox21.Visible = False
+        ImageBox1.Visible = True
+        ImageBox2.Visible = False
+        ImageBox3.Visible = False
+        ImageBox4.Visible = False
+        ImageBox5.Visible = False
+        ImageBox6.Visible = False
+        ImageBox7.Visible = False
+        ImageBox8.Visible = False
+        ImageBox9.Visible = False
+        ImageBox10.Visible = False
+        ImageBox11.Visible = False
+        ImageBox12.Visible = False
+        ImageBox13.Visible = False
+        ImageBox14.Visible = False
+        ItemPicture1.Visible = False
+        ItemPicture2.Visible = False
+        ItemPicture3.Visible = False
+        ItemPicture4.Visible = False
+        ItemPicture5.Visible = False
+        ItemPicture6.Visible = False
+        ItemPicture7.Visible = False
         ' Only the first box of each set stays visible after load.
-        TextBox1.Visible = True
-        TextBox2.Visible = False
-        TextBox3.Visible = False
-        TextBox4.Visible = False
-        TextBox5.Visible = False
-        TextBox6.Visible = False
-        TextBox7.Visible = False
-        TextBox8.Visible = False
-        TextBox9.Visible = False
-        TextBox10.Visible = False
-        TextBox11.Visible = False
-        TextBox12.Visible = False
-        TextBox13.Visible = False
-        TextBox14.Visible = False
-        TextBox15.Visible = False
-        TextBox16.Visible = False
-        TextBox17.Visible = False
-        TextBox18.Visible = False
-        TextBox19.Visible = False
-        TextBox20.Visible = False
-        TextBox21.Visible = False
-        PBoxParam1.Visible = True
-        PBoxParam2.Visible = False
-        PBoxParam3.Visible = False
-        PBoxParam4.Visible = False
-        PBoxParam5.Visible = False
-        PBoxParam6.Visible = False
-        PBoxParam7.Visible = False
-        PBoxParam8.Visible = False
-        PBoxParam9.Visible = False
-        PBoxParam10.Visible = False
-        PBoxParam11.Visible = False
-        PBoxParam12.Visible = False
-        PBoxParam13.Visible = False
-        PBoxParam14.Visible = False
-        PBoxParam15.Visible = False
-        PBoxParam16.Visible = False
-        PBoxParam17.Visible = False
-        PBoxParam18.Visible = False
-        PBoxParam19.Visible = False
-        PBoxParam20.Visible = False
-        PBoxParam21.Visible = False
+        ValueBox1.Visible = True
+        ValueBox2.Visible = False
+        ValueBox3.Visible = False
+        ValueBox4.Visible = False
+        ValueBox5.Visible = False
+        ValueBox6.Visible = False
+        ValueBox7.Visible = False
+        ValueBox8.Visible = False
+        ValueBox9.Visible = False
+        ValueBox10.Visible = False
+        ValueBox11.Visible = False
+        ValueBox12.Visible = False
+        ValueBox13.Visible = False
+        ValueBox14.Visible = False
+        ItemText1.Visible = False
+        ItemText2.Visible = False
+        ItemText3.Visible = False
+        ItemText4.Visible = False
+        ItemText5.Visible = False
+        ItemText6.Visible = False
+        ItemText7.Visible = False
+        ParamImageBox1.Visible = True
+        ParamImageBox2.Visible = False
+        ParamImageBox3.Visible = False
+        ParamImageBox4.Visible = False
+        ParamImageBox5.Visible = False
+        ParamImageBox6.Visible = False
+        ParamImageBox7.Visible = False
+        ParamImageBox8.Visible = False
+        ParamImageBox9.Visible = False
+        ParamImageBox10.Visible = False
+        ParamImageBox11.Visible = False
+        ParamImageBox12.Visible = False
+        ParamImageBox13.Visible = False
+        ParamImageBox14.Visible = False
+        ParamPicture1.Visible = False
+        ParamPicture2.Visible = False
+        ParamPicture3.Visible = False
+        ParamPicture4.Visible = False
+        ParamPicture5.Visible = False
+        ParamPicture6.Visible = False
+        ParamPicture7.Visible = False
 
 
         'list of possible options for the functions
@@ -155,7 +155,7 @@ Partial Class ConfigForm
         items.Add(New ConfigItem(StringTable.GetString349(), StringTable.GetString346()))
         items.Add(New ConfigItem(StringTable.GetString350(), StringTable.GetString346()))
 
-        With cbBoxFirstFunction
+        With AxisXCombo
             .DisplayMember = StringTable.GetString351()
             .ValueMember = StringTable.GetString352()
             ' DataSource is set after DisplayMember and ValueMember so binding uses them. ToArray
@@ -163,7 +163,7 @@ Partial Class ConfigForm
             .DataSource = items.ToArray()
         End With
         ' Binding selects the first item, so the saved text has to be applied after DataSource.
-        cbBoxFirstFunction.Text = firstValue 'initialize with current.
+        AxisXCombo.Text = firstValue 'initialize with current.
 
 
         items.Clear()
@@ -171,15 +171,15 @@ Partial Class ConfigForm
         items.Add(New ConfigItem(StringTable.GetString343(), StringTable.GetString344()))
         items.Add(New ConfigItem(StringTable.GetString345(), StringTable.GetString353()))
 
-        With cbBoxSecondFunction
+        With AxisYCombo
             .DisplayMember = StringTable.GetString351()
             .ValueMember = StringTable.GetString352()
             .DataSource = items.ToArray()
         End With
-        cbBoxSecondFunction.Text = secondValue
+        AxisYCombo.Text = secondValue
         ' Runs the button's Click handler once both boxes hold their values. PerformClick does
         ' nothing if the button cannot be selected.
-        BTNLoadSettings.PerformClick()
+        ActionButton.PerformClick()
 
     End Sub
 

@@ -569,7 +569,7 @@ Class SelectionForm
         Try
             ' The session id is read once, so all three commands carry the same id even if the
             ' setting changes during the delays.
-            _sessionId = B.AppSettings.Default.SessionId
+            _sessionId = SettingsAccess.Settings.SessionId
             ' Commands are sent in a fixed order: mode, then offset, then line. Each one is
             ' prefix, session id, selected value, separator, serial, terminator. If a list is
             ' empty, SelectedValue is Nothing, and the & operator turns that into an empty

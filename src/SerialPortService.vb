@@ -110,13 +110,13 @@ Class SerialPortService
             lport.Open()
 
             '--- ïŋ―|ïŋ―[ïŋ―gïŋ―ÏXïŋ―ïŋ― ---
-            My.Forms.ControlForm.PortStatusLabel.Text = StringTable.GetString175()
-            My.Forms.PortForm.ConnectButton.Enabled = False
-            My.Forms.PortForm.DisconnectButton.Enabled = True
-            My.Forms.PortForm.PollTimer.Start()
-            My.Forms.PortForm.SendTimer.Start()
-            My.Forms.PortForm.Close()
-            My.Forms.ControlForm.StartButton.Enabled = True
+            My.Forms.MainForm.PortStatusLabel.Text = StringTable.GetString175()
+            My.Forms.MainForm2.BtConnect.Enabled = False
+            My.Forms.MainForm2.BtDisconnect.Enabled = True
+            My.Forms.MainForm2.TimerClock.Start()
+            My.Forms.MainForm2.TimerCountDwn.Start()
+            My.Forms.MainForm2.Close()
+            My.Forms.MainForm.StartButton.Enabled = True
 
             '--- ïŋ―Kïŋ―Cïŋ―Aïŋ―ïŋ―Ôïŋ―ïŋ―ĖœXïŋ―V ---
             SyncLock writeLock
@@ -138,9 +138,9 @@ Class SerialPortService
             End If
         End SyncLock
 
-        My.Forms.ControlForm.PortStatusLabel.Text = StringTable.GetString176()
-        My.Forms.PortForm.ConnectButton.Enabled = True
-        My.Forms.PortForm.DisconnectButton.Enabled = False
+        My.Forms.MainForm.PortStatusLabel.Text = StringTable.GetString176()
+        My.Forms.MainForm2.BtConnect.Enabled = True
+        My.Forms.MainForm2.BtDisconnect.Enabled = False
     End Sub
 
     ''' <summary>

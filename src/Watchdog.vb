@@ -33,7 +33,7 @@ Friend Class Watchdog
             Await Task.Run(Sub()
                                Dim receivedHeader As Boolean = False
 
-                               For Each deviceEvent As DeviceInfo In New DeviceQuery(13023, "PRN").Events()
+                               For Each deviceEvent As DeviceInfo In New DeviceFinder(13023, "PRN").GetDevices()
 
                                    If deviceEvent.Description = StatusCache._defaultStatus Then
 
