@@ -1,0 +1,36 @@
+<Collection("Program")>
+Public Class StartTests
+
+    <Fact>
+    Public Sub SearchesThreeTimesThenWarnsAndOpensTheMainWindow()
+        Program.Forms.MainForm.Hide()
+        Using responder As New DeviceResponder()
+            Dim warning = CloseWhenShown(App.Resources.StringTable.GetString713())
+            Dim splash As New SplashForm()
+            splash.Show()
+
+            Assert.True(PumpUntil(Function() warning.IsCompleted, 20000))
+            Assert.True(warning.Result)
+            Assert.Equal(3, responder.Queries)
+            Assert.True(PumpUntil(Function() splash.IsDisposed, 5000))
+            Assert.True(Program.Forms.MainForm.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FindsTheDeviceAndOpensTheMainWindowWithoutWarning()
+        Program.Forms.MainForm.Hide()
+        StatusCache._currentPort = ""
+        Using responder As New DeviceResponder("$PRM,/dev/ttyUSB6," & App.Resources.StringTable.GetString179() & ",board,")
+            Dim splash As New SplashForm()
+            splash.Show()
+
+            Assert.True(PumpUntil(Function() splash.IsDisposed, 10000))
+            Assert.Equal(1, responder.Queries)
+            Assert.Equal("/dev/ttyUSB6", StatusCache.CurrentPort())
+            Assert.True(StatusCache.IsStale())
+            Assert.True(Program.Forms.MainForm.Visible)
+        End Using
+    End Sub
+
+End Class
