@@ -29,10 +29,10 @@ Partial Class ConfigForm
     Private Sub LoadSettings(sender As Object, e As EventArgs) Handles MyBase.Load
         'get settings
 
-        Dim firstValue As String
-        ' If reading fails before the value is read, it stays Nothing for the assignment after the
-        ' list is bound.
-        Dim secondValue As String
+        ' If reading fails before a value is read, the first count stays for the assignment after the
+        ' list is bound, so the click at the end of the load finds a number in each box.
+        Dim firstValue As String = StringTable.GetString341()
+        Dim secondValue As String = StringTable.GetString341()
 
         ' Starts as Nothing so the Catch closes the reader only if it was created.
         Dim reader As XmlTextReader = Nothing
