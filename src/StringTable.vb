@@ -944,7 +944,7 @@ Friend Module StringTable
     End Function
 
     Friend Function GetString382() As String
-        Return "Countdown"
+        Return "Countdown round"
     End Function
 
     Friend Function GetString383() As String

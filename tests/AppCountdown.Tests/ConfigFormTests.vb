@@ -1,4 +1,3 @@
-<Collection("Program")>
 Public Class ConfigFormTests
 
     Private ReadOnly _settingsFile As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "/AppCountdown.settings.xml"
@@ -76,6 +75,7 @@ Public Class ConfigFormTests
         Next
         Assert.Equal(45D, Program.Forms.MainForm.IntervalBox.Value)
         reopened.Dispose()
+        File.Delete(_settingsFile)
     End Sub
 
     <Fact>

@@ -1,4 +1,3 @@
-<Collection("Program")>
 Public Class CountdownClockTests
 
     Private Function NewClock() As CountdownClock

@@ -1,4 +1,3 @@
-<Collection("Program")>
 Public Class CountdownTimerTests
 
     <Fact>

@@ -1,4 +1,3 @@
-<Collection("Program")>
 Public Class DeviceTests
 
     Private ReadOnly _wanted As String = App.Resources.StringTable.GetString179()

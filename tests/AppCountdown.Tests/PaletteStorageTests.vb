@@ -1,4 +1,3 @@
-<Collection("Program")>
 Public Class PaletteStorageTests
 
     Private ReadOnly _folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "AppCountdown", "Layouts")

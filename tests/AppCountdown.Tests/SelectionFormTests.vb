@@ -1,4 +1,3 @@
-<Collection("Program")>
 Public Class SelectionFormTests
 
     Private Shared Function Captions(list As ComboBox) As String()

@@ -1,21 +1,18 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: TestCollectionOrderer("App.Countdown.Tests.StartFirst", "AppCountdown.Tests")>
 
 ''' <summary>
-''' All tests share the program's singletons (the serial writer, the watchdog, the status cache), so
-''' they run one at a time in one collection; the writer thread is stopped once they are done.
+''' The tests share the program's singletons, so they run one at a time, and the start runs first:
+''' each later test that opens the main window starts the watchdog, whose device queries the start
+''' would count as its own.
 ''' </summary>
-<CollectionDefinition("Program")>
-Public Class ProgramCollection
-    Implements ICollectionFixture(Of ProgramFixture)
-End Class
+Public Class StartFirst
+    Implements ITestCollectionOrderer
 
-Public Class ProgramFixture
-    Implements IDisposable
+    Public Function OrderTestCollections(collections As IEnumerable(Of ITestCollection)) As IEnumerable(Of ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
+        Return collections.OrderBy(Function(c) Not c.DisplayName.EndsWith("." & NameOf(StartTests)))
+    End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Watchdog.Stop()
-        SerialPortService.GetInstance().StopWriter()
-    End Sub
 End Class
 
 Friend Module Support
