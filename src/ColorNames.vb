@@ -23,8 +23,9 @@ Class ColorNames
         '--- ïŋ―Ččïŋ―ïŋ―ïŋ―æū ---
         If c.A = 0 Then Return StringTable.GetString173()
 
-        ' Drops the alpha digits and lowercases the rest. Opaque red gives "ff0000".
-        Dim cname As String = Hex(c.ToArgb).Substring(2).ToLower
+        ' Pads to eight digits, drops the alpha digits and lowercases the rest. Opaque red gives
+        ' "ff0000".
+        Dim cname As String = Hex(c.ToArgb).PadLeft(8, "0"c).Substring(2).ToLower
         Dim oname As String = StringTable.GetString153()
         ' TryGetValue sets oname to Nothing on a miss, so the check below works whatever its
         ' initial value.

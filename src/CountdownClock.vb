@@ -91,7 +91,7 @@ Class CountdownClock
         _remainingText = StringTable.GetString503()
         _windowStart = 0
         _windowEnd = 0
-        _windowStartText = FeedTimeStr()
+        _windowStartText = StringTable.GetString503()
     End Sub
 
     Friend Sub SetColorsEnabled(s As Boolean)

@@ -40,7 +40,7 @@ Class MainForm2
         Try
             SerialPortService.GetInstance().Open(cmbPort.Text)
         Catch ex As Exception
-
+            MessageBox.Show(Me, ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

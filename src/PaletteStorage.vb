@@ -58,9 +58,10 @@ Friend Class PaletteStorage
         For Each fnm In IO.Directory.EnumerateFiles(fnms)
             If IO.Path.GetExtension(fnm) = StringTable.GetString141() Then
                 'ïŋ―tïŋ―@ïŋ―Cïŋ―ïŋ―ïŋ―Ė“ïŋ―ïŋ―eïŋ―ïŋ―ÇÝïŋ―ïŋ―Üïŋ―.
+                Dim reader As Xml.XmlTextReader = Nothing
                 Try
                     ' A file that fails to open or parse is left out of the list without notice.
-                    Dim reader As New Xml.XmlTextReader(fnm)
+                    reader = New Xml.XmlTextReader(fnm)
                     ' A file containing a DTD throws here and is skipped.
                     reader.DtdProcessing = Xml.DtdProcessing.Prohibit
                     ' The display name comes from the root element, while the file name without
@@ -70,6 +71,9 @@ Friend Class PaletteStorage
                     reader.Close()
                     result.Add(New PaletteEntry(nm, IO.Path.GetFileNameWithoutExtension(fnm)))
                 Catch ex As Exception
+                    If Not reader Is Nothing Then
+                        reader.Close()
+                    End If
                 End Try
             End If
         Next
@@ -86,9 +90,10 @@ Friend Class PaletteStorage
     Friend Function ReadColorGrid(ByVal name As String) As Color(,)
         ' The name is the file identifier (PaletteEntry.FilePath), not the display name.
         Dim fp = getDiagramConfigFilePath(name)
+        Dim reader As Xml.XmlTextReader = Nothing
         Try
             'ïŋ―ïŋ―ïŋ―Cïŋ―ïŋ―ïŋ―Ôïŋ―
-            Dim reader As New Xml.XmlTextReader(fp)
+            reader = New Xml.XmlTextReader(fp)
             reader.DtdProcessing = Xml.DtdProcessing.Prohibit
             reader.ReadToFollowing(StringTable.GetString142())
             Dim nm As String = reader(StringTable.GetString143())
@@ -109,6 +114,9 @@ Friend Class PaletteStorage
             reader.Close()
             Return result
         Catch ex As Exception
+            If Not reader Is Nothing Then
+                reader.Close()
+            End If
         End Try
         ' Nothing means the file was missing or malformed, so callers must check for it.
         Return Nothing
@@ -185,7 +193,8 @@ Friend Class PaletteStorage
         End Sub
 
         Friend Shared Function CompareNames(x As PaletteEntry, y As PaletteEntry)
-            If x Is Nothing OrElse x.Name Is Nothing Then Return 1
+            ' Two unnamed entries are equal; otherwise an unnamed one sorts last.
+            If x Is Nothing OrElse x.Name Is Nothing Then Return If(y Is Nothing OrElse y.Name Is Nothing, 0, 1)
             If y Is Nothing OrElse y.Name Is Nothing Then Return -1
             Return x.Name.CompareTo(y.Name)
         End Function

@@ -106,7 +106,8 @@ Class SerialPortService
             lport.Parity = IO.Ports.Parity.None
             lport.StopBits = IO.Ports.StopBits.One
             lport.DataBits = 8
-            ' If opening fails, the catch leaves both the UI and the current port unchanged.
+            ' If opening fails, the catch leaves both the UI and the current port unchanged and
+            ' passes the error on to the caller, which shows it.
             lport.Open()
 
             '--- ïŋ―|ïŋ―[ïŋ―gïŋ―ÏXïŋ―ïŋ― ---
@@ -124,6 +125,7 @@ Class SerialPortService
                 port = lport
             End SyncLock
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -135,6 +137,8 @@ Class SerialPortService
         SyncLock writeLock
             If Not port Is Nothing Then
                 port.Close()
+                ' The writer then keeps commands queued until a port is open again.
+                port = Nothing
             End If
         End SyncLock
 

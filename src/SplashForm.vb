@@ -71,7 +71,8 @@ Partial Class SplashForm
             Await Task.Delay(500)
         Loop
 
-        If Not found Then MessageBox.Show(Me, StringTable.GetString712(), StringTable.GetString713(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ' The warning is shown on the splash's own thread; this method runs on a pool thread.
+        If Not found Then Invoke(Sub() MessageBox.Show(Me, StringTable.GetString712(), StringTable.GetString713(), MessageBoxButtons.OK, MessageBoxIcon.Error))
 
         bft = True
     End Function

@@ -25,6 +25,25 @@ Public Class SerialTests
     End Sub
 
     <Fact>
+    Public Sub ConnectingToAMissingPortSaysSoAndStaysDisconnected()
+        Dim portForm = Program.Forms.MainForm2
+        portForm.Show()
+        Pump(200)
+        ' The list is made when the window first loads; a port unplugged since then stays in it.
+        portForm.cmbPort.Items.Add(Board.PortName & "-unplugged")
+        portForm.cmbPort.Text = Board.PortName & "-unplugged"
+        Assert.Equal(Board.PortName & "-unplugged", portForm.cmbPort.Text)
+        Dim message = CloseWhenShown(portForm.Text, portForm)
+
+        portForm.BtConnect.PerformClick()
+        Assert.True(PumpUntil(Function() message.IsCompleted, 20000))
+        Assert.True(message.Result)
+        Assert.True(portForm.BtConnect.Enabled)
+        Assert.True(portForm.Visible)
+        portForm.Hide()
+    End Sub
+
+    <Fact>
     Public Sub FramesCommandsAndShedsDroppableOnesPastTheBacklog()
         Dim offset = Board.Connect()
         Dim writer = SerialPortService.GetInstance()

@@ -3,17 +3,23 @@ Public Class StartTests
     <Fact>
     Public Sub SearchesThreeTimesThenWarnsAndOpensTheMainWindow()
         Program.Forms.MainForm.Hide()
-        Using responder As New DeviceResponder()
-            Dim warning = CloseWhenShown(App.Resources.StringTable.GetString713())
-            Dim splash As New SplashForm()
-            splash.Show()
+        ' The check .NET makes under a debugger: a window's handle is used only on its own thread.
+        Control.CheckForIllegalCrossThreadCalls = True
+        Try
+            Using responder As New DeviceResponder()
+                Dim warning = CloseWhenShown(App.Resources.StringTable.GetString713())
+                Dim splash As New SplashForm()
+                splash.Show()
 
-            Assert.True(PumpUntil(Function() warning.IsCompleted, 20000))
-            Assert.True(warning.Result)
-            Assert.Equal(3, responder.Queries)
-            Assert.True(PumpUntil(Function() splash.IsDisposed, 5000))
-            Assert.True(Program.Forms.MainForm.Visible)
-        End Using
+                Assert.True(PumpUntil(Function() warning.IsCompleted, 20000))
+                Assert.True(warning.Result)
+                Assert.Equal(3, responder.Queries)
+                Assert.True(PumpUntil(Function() splash.IsDisposed, 5000))
+                Assert.True(Program.Forms.MainForm.Visible)
+            End Using
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = False
+        End Try
     End Sub
 
     <Fact>

@@ -38,11 +38,11 @@ Friend Module Support
     ''' Watches, on another thread, for an open window with the given title and closes it as a user
     ''' would; the task tells whether the window came.
     ''' </summary>
-    Friend Function CloseWhenShown(title As String) As Task(Of Boolean)
+    Friend Function CloseWhenShown(title As String, Optional besides As Form = Nothing) As Task(Of Boolean)
         Return Task.Run(Function()
                             Dim watch = Stopwatch.StartNew()
                             Do While watch.ElapsedMilliseconds < 20000
-                                Dim window = Application.OpenForms.Cast(Of Form)().ToList().FirstOrDefault(Function(f) f.Text = title)
+                                Dim window = Application.OpenForms.Cast(Of Form)().ToList().FirstOrDefault(Function(f) f.Text = title AndAlso f IsNot besides)
                                 If window IsNot Nothing Then
                                     Thread.Sleep(200)
                                     window.BeginInvoke(Sub() window.Close())
