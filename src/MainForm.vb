@@ -37,7 +37,7 @@ Partial Friend Class MainForm
     End Sub
 
     Private Sub ConnectionButton_Click(sender As Object, e As EventArgs) Handles ConnectionButton.Click
-        My.Forms.MainForm2.Show()
+        My.Forms.PortForm.Show()
     End Sub
 
     Private Sub SettingsButton_Click(sender As Object, e As EventArgs) Handles SettingsButton.Click

@@ -37,17 +37,17 @@ Class SerialPortService
     ''' <summary>
     ''' ïŋ―{ïŋ―}. 
     ''' </summary>
-    Const _blen As Integer = 16
+    Const BacklogLimit As Integer = 16
 
     ''' <summary>
     ''' Setting this to True ends the writer loop. Nothing resets it, so the loop cannot restart on
     ''' this instance.
     ''' </summary>
-    Private mngsLock As Object = False
+    Private stopWriting As Boolean = False
     ''' <summary>
     ''' ïŋ―Xïŋ―ïŋ―ïŋ―bïŋ―h.
     ''' </summary>
-    Private thd As Threading.Thread
+    Private writerThread As Threading.Thread
     ''' <summary>
     ''' Guarded by SyncLock on itself whenever commands are enqueued or dequeued.
     ''' </summary>
@@ -67,18 +67,18 @@ Class SerialPortService
     ''' </summary>
     Private Sub New()
         '--- ïŋ―Vïŋ―ïŋ―ïŋ―ïŋ―ïŋ―[ïŋ―Xïŋ―ïŋ―ïŋ―bïŋ―h ---
-        thd = New Threading.Thread(AddressOf Me.mngs)
-        thd.Start()
+        writerThread = New Threading.Thread(AddressOf Me.WriteQueued)
+        writerThread.Start()
     End Sub
 
     Friend Sub StopWriter()
-        mngsLock = True
+        stopWriting = True
     End Sub
 
     ''' <summary>
     ''' ïŋ―Gïŋ―ïŋ―ïŋ―[.
     ''' </summary>
-    Private Shared insts As SerialPortService
+    Private Shared instance As SerialPortService
 
     ''' <summary>
     ''' ïŋ―Cïŋ―ïŋ―ïŋ―Xïŋ―^ïŋ―ïŋ―ïŋ―Xïŋ―ïŋ―ïŋ―æū.
@@ -86,53 +86,49 @@ Class SerialPortService
     ''' <returns>ïŋ―Cïŋ―ïŋ―ïŋ―Xïŋ―^ïŋ―ïŋ―ïŋ―X.</returns>
     Friend Shared ReadOnly Property GetInstance() As SerialPortService
         Get
-            If insts Is Nothing Then insts = New SerialPortService
-            Return insts
+            If instance Is Nothing Then instance = New SerialPortService
+            Return instance
         End Get
     End Property
 
     ''' <summary>
     ''' ïŋ―Xïŋ―ïŋ―ïŋ―Cïŋ―hïŋ―zïŋ―ïŋ―ïŋ―ïŋ―ïŋ―Aïŋ―uïŋ―[ïŋ―ïŋ―ïŋ―ïŋ―ïŋ―[ïŋ―gïŋ―.
     ''' </summary>
-    ''' <param name="pn">ïŋ―ïŋ―.</param>
-    Friend Sub Open(pn As String)
-        Try
-            '--- ïŋ―Vïŋ―ïŋ―ïŋ―ïŋ―ïŋ―[ïŋ―|ïŋ―[ïŋ―gïŋ―\ïŋ―z ---
-            Dim lport As New IO.Ports.SerialPort
-            lport.PortName = pn
-            ' The link uses 9600 baud, 8 data bits, no parity and one stop bit, and the board must
-            ' use the same settings.
-            lport.BaudRate = 9600
-            lport.Parity = IO.Ports.Parity.None
-            lport.StopBits = IO.Ports.StopBits.One
-            lport.DataBits = 8
-            ' If opening fails, the catch leaves both the UI and the current port unchanged and
-            ' passes the error on to the caller, which shows it.
-            lport.Open()
+    ''' <param name="portName">ïŋ―ïŋ―.</param>
+    Friend Sub Open(portName As String)
+        '--- ïŋ―Vïŋ―ïŋ―ïŋ―ïŋ―ïŋ―[ïŋ―|ïŋ―[ïŋ―gïŋ―\ïŋ―z ---
+        Dim lport As New IO.Ports.SerialPort
+        lport.PortName = portName
+        ' The link uses 9600 baud, 8 data bits, no parity and one stop bit, and the board must
+        ' use the same settings.
+        lport.BaudRate = 9600
+        lport.Parity = IO.Ports.Parity.None
+        lport.StopBits = IO.Ports.StopBits.One
+        lport.DataBits = 8
+        ' If opening fails, the error goes to the caller, which shows it, and both the UI and the
+        ' current port stay unchanged.
+        lport.Open()
 
-            '--- ïŋ―|ïŋ―[ïŋ―gïŋ―ÏXïŋ―ïŋ― ---
-            My.Forms.MainForm.PortStatusLabel.Text = StringTable.GetString175()
-            My.Forms.MainForm2.BtConnect.Enabled = False
-            My.Forms.MainForm2.BtDisconnect.Enabled = True
-            My.Forms.MainForm2.TimerClock.Start()
-            My.Forms.MainForm2.TimerCountDwn.Start()
-            My.Forms.MainForm2.Close()
-            My.Forms.MainForm.StartButton.Enabled = True
+        '--- ïŋ―|ïŋ―[ïŋ―gïŋ―ÏXïŋ―ïŋ― ---
+        My.Forms.MainForm.PortStatusLabel.Text = StringTable.GetString175()
+        My.Forms.PortForm.BtConnect.Enabled = False
+        My.Forms.PortForm.BtDisconnect.Enabled = True
+        My.Forms.PortForm.TimerClock.Start()
+        My.Forms.PortForm.TimerCountDwn.Start()
+        My.Forms.PortForm.Close()
+        My.Forms.MainForm.StartButton.Enabled = True
 
-            '--- ïŋ―Kïŋ―Cïŋ―Aïŋ―ïŋ―Ôïŋ―ïŋ―ĖœXïŋ―V ---
-            SyncLock writeLock
-                ' The writer sees the new port only after it is open.
-                port = lport
-            End SyncLock
-        Catch ex As Exception
-            Throw
-        End Try
+        '--- ïŋ―Kïŋ―Cïŋ―Aïŋ―ïŋ―Ôïŋ―ïŋ―ĖœXïŋ―V ---
+        SyncLock writeLock
+            ' The writer sees the new port only after it is open.
+            port = lport
+        End SyncLock
     End Sub
 
     ''' <summary>
     ''' ïŋ―Vïŋ―ïŋ―ïŋ―ïŋ―ïŋ―[ïŋ―|ïŋ―[ïŋ―gïŋ―ïŋ―ïŋ―.
     ''' </summary>
-    Friend Sub Close2()
+    Friend Sub Close()
         '--- ïŋ―Vïŋ―ïŋ―ïŋ―ïŋ―ïŋ―[ïŋ―Õ“] ---
         SyncLock writeLock
             If Not port Is Nothing Then
@@ -143,8 +139,8 @@ Class SerialPortService
         End SyncLock
 
         My.Forms.MainForm.PortStatusLabel.Text = StringTable.GetString176()
-        My.Forms.MainForm2.BtConnect.Enabled = True
-        My.Forms.MainForm2.BtDisconnect.Enabled = False
+        My.Forms.PortForm.BtConnect.Enabled = True
+        My.Forms.PortForm.BtDisconnect.Enabled = False
     End Sub
 
     ''' <summary>
@@ -154,14 +150,13 @@ Class SerialPortService
     ''' <param name="importance">ïŋ―Dïŋ―æx.</param>
     Friend Sub Enqueue(cmd As String, Optional importance As WritePriority = WritePriority.Essential)
         SyncLock cmds
-            Dim mng As New QueuedMessage With {.Text = cmd, .Priority = importance}
-            cmds.Enqueue(mng)
+            cmds.Enqueue(New QueuedMessage With {.Text = cmd, .Priority = importance})
         End SyncLock
     End Sub
 
-    Private Sub mngs()
-        Dim cache As QueuedMessage
-        While Not mngsLock
+    Private Sub WriteQueued()
+        Dim message As QueuedMessage
+        While Not stopWriting
 
             ' This is a cheap check without the lock. The count is checked again under the lock
             ' before dequeuing.
@@ -170,7 +165,7 @@ Class SerialPortService
                 Continue While
             End If
 
-            ' writeLock is held through dequeue and write, so Open and Close2 wait until the
+            ' writeLock is held through dequeue and write, so Open and Close wait until the
             ' current command has been sent.
             SyncLock writeLock
                 If port Is Nothing Then
@@ -185,11 +180,10 @@ Class SerialPortService
                     End If
                     ' A backlog over 16 removes every droppable command, and essential ones keep
                     ' their order. With 20 queued, 5 of them droppable, 15 remain.
-                    If cmds.Count > _blen Then
-                        Dim cnvs = New List(Of QueuedMessage)(cmds.ToArray())
-                        Dim nsrch = cnvs.FindAll(Function(e) e.Priority = WritePriority.Essential)
+                    If cmds.Count > BacklogLimit Then
+                        Dim essentials = New List(Of QueuedMessage)(cmds.ToArray()).FindAll(Function(e) e.Priority = WritePriority.Essential)
                         cmds.Clear()
-                        For Each e In nsrch
+                        For Each e In essentials
                             cmds.Enqueue(e)
                         Next
                     End If
@@ -197,7 +191,7 @@ Class SerialPortService
                     If cmds.Count <= 0 Then
                         Continue While
                     End If
-                    cache = cmds.Dequeue()
+                    message = cmds.Dequeue()
                 End SyncLock
 
                 '--- ïŋ―ïŋ―ïŋ―M ---
@@ -205,12 +199,12 @@ Class SerialPortService
                     ' A droppable command is discarded when the port still has unsent bytes, so it
                     ' never delays the line.
                     If port.BytesToWrite > 0 AndAlso
-                        cache.Priority = WritePriority.Droppable Then
+                        message.Priority = WritePriority.Droppable Then
                         Continue While
                     End If
                     ' Each command is wrapped in a fixed prefix and suffix. If the write fails,
                     ' that command is lost.
-                    port.Write(StringTable.GetString177() & cache.Text & StringTable.GetString178())
+                    port.Write(StringTable.GetString177() & message.Text & StringTable.GetString178())
                 Catch ex As Exception
                 End Try
             End SyncLock

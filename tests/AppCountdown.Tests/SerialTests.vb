@@ -2,7 +2,7 @@ Public Class SerialTests
 
     <Fact>
     Public Sub ConnectAndDisconnectThroughTheConnectionWindow()
-        Dim portForm = Program.Forms.MainForm2
+        Dim portForm = Program.Forms.PortForm
         portForm.Show()
         Pump(200)
         portForm.cmbPort.Text = Board.PortName
@@ -26,7 +26,7 @@ Public Class SerialTests
 
     <Fact>
     Public Sub ConnectingToAMissingPortSaysSoAndStaysDisconnected()
-        Dim portForm = Program.Forms.MainForm2
+        Dim portForm = Program.Forms.PortForm
         portForm.Show()
         Pump(200)
         ' The list is made when the window first loads; a port unplugged since then stays in it.

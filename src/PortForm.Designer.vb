@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class MainForm2
+Partial Class PortForm
     Inherits System.Windows.Forms.Form
 
     'Form remplace la méthode Dispose pour nettoyer la liste des composants.
@@ -23,7 +23,7 @@ Partial Class MainForm2
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm2))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PortForm))
         Me.cmbBaud = New System.Windows.Forms.ComboBox()
         Me.cmbPort = New System.Windows.Forms.ComboBox()
         Me.BtConnect = New System.Windows.Forms.Button()
@@ -107,7 +107,7 @@ Partial Class MainForm2
         '
         Me.TimerCountDwn.Interval = 1000
         '
-        'MainForm2
+        'PortForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -121,7 +121,7 @@ Partial Class MainForm2
         Me.Controls.Add(Me.cmbBaud)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
-        Me.Name = "MainForm2"
+        Me.Name = "PortForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "CONNEXION DU CHRONOMETRE"
         Me.ResumeLayout(False)

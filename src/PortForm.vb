@@ -1,7 +1,7 @@
 Imports System.IO.Ports
 Imports App.Resources
 
-Class MainForm2
+Class PortForm
     Private Sub FormSerialSettings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         My.Application.ChangeUICulture(StringTable.GetString194())
 
@@ -45,6 +45,6 @@ Class MainForm2
     End Sub
 
     Private Sub BtDisconnect_Click(sender As Object, e As EventArgs) Handles BtDisconnect.Click
-        SerialPortService.GetInstance().Close2()
+        SerialPortService.GetInstance().Close()
     End Sub
 End Class
