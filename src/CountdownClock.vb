@@ -221,7 +221,7 @@ Class CountdownClock
         If Not PrevCurrentTimeStr = _nowText Then
             PrevCurrentTimeStr = _nowText
 
-            If StatusCache.IsStale() Then
+            If StatusCache.IsDevicePresent() Then
                 SerialPortService.GetInstance().Enqueue(SubtitleCT & MessageIndex & healthSuntitleSub() & _nowText, SerialPortService.WritePriority.Droppable)
             Else
                 SerialPortService.GetInstance().Enqueue(SubtitleCT & MessageIndex & StringTable.GetString690(), SerialPortService.WritePriority.Droppable)
@@ -284,7 +284,7 @@ Class CountdownClock
             If finish Then CloseSS()
             CloseSSHighlight()
 
-            If StatusCache.IsStale() Then
+            If StatusCache.IsDevicePresent() Then
                 ' The final text is enqueued with priority value 0 and other countdown texts with
                 ' 1.
                 SerialPortService.GetInstance().Enqueue(SubtitleST & MessageIndex & healthSuntitleMain() & _displayText, CType(If(_displayText = DefaultFeedTime, 0, 1), SerialPortService.WritePriority))

@@ -13,9 +13,8 @@ Partial Class SplashForm
         SetUp()
     End Sub
     Private Sub SetUp()
-        Dim bs = My.Application
-        bs.SplashScreen = Me
-        bs.MinimumSplashScreenDisplayTime = 30000000
+        My.Application.SplashScreen = Me
+        My.Application.MinimumSplashScreenDisplayTime = 30000000
 
         FormBorderStyle = FormBorderStyle.None
         StartPosition = FormStartPosition.CenterScreen
@@ -54,14 +53,12 @@ Partial Class SplashForm
         ' There are at most three searches, 500 ms apart. A match skips the delay and ends the
         ' loop.
         Do While Not found And attempt < 3
-            Dim fi = New DeviceFinder(13023, StringTable.GetString703())
-            For Each fs In fi.GetDevices()
+            For Each device In New DeviceFinder(13023, StringTable.GetString703()).GetDevices()
                 ' Every match overwrites the cached port and refresh time, so the last matching
                 ' device in the list wins.
-                If fs.Description = StatusCache._defaultStatus Then
-                    Dim st = DateTime.Now
-                    StatusCache._lastRefreshTicks = st.Ticks
-                    StatusCache._currentPort = fs.Identifier
+                If device.Description = StatusCache._wantedDescription Then
+                    StatusCache._lastRefreshTicks = DateTime.Now.Ticks
+                    StatusCache._currentPort = device.Identifier
                     found = True
                 End If
             Next

@@ -5,17 +5,17 @@ Imports App.Resources
 ''' </summary>
 Friend Module StatusCache
 
-    Friend _defaultStatus As String = StringTable.GetString179()
+    Friend _wantedDescription As String = StringTable.GetString179()
 
     Friend _currentPort As String = StringTable.GetString153()
 
     ''' <summary>
-    ''' Zero means never refreshed, and IsStale then returns False.
+    ''' Zero means never refreshed, and IsDevicePresent then returns False.
     ''' </summary>
     Friend _lastRefreshTicks As Long = 0
-    Friend _refreshIntervalMs As Long = 1000
+    Friend _missCount As Long = 1000
 
-    Friend Function IsStale() As Boolean
+    Friend Function IsDevicePresent() As Boolean
         ' Returns True only when a refresh happened within the last 50 seconds and a port name is
         ' set.
         Return If(_lastRefreshTicks < DateTime.Now.AddSeconds(-50).Ticks, False, _currentPort <> StringTable.GetString153())

@@ -31,34 +31,34 @@ Friend Class Watchdog
             Await Task.Delay(15000, CancelToken)
 
             Await Task.Run(Sub()
-                               Dim receivedHeader As Boolean = False
+                               Dim found As Boolean = False
 
-                               For Each deviceEvent As DeviceInfo In New DeviceFinder(13023, "PRN").GetDevices()
+                               For Each device As DeviceInfo In New DeviceFinder(13023, "PRN").GetDevices()
 
-                                   If deviceEvent.Description = StatusCache._defaultStatus Then
+                                   If device.Description = StatusCache._wantedDescription Then
 
-                                       receivedHeader = True
+                                       found = True
                                        ' A match resets the miss counter, so only consecutive
                                        ' misses count.
-                                       StatusCache._refreshIntervalMs = 0
+                                       StatusCache._missCount = 0
                                        StatusCache._lastRefreshTicks = DateTime.Now.Ticks
-                                       StatusCache._currentPort = deviceEvent.Identifier
+                                       StatusCache._currentPort = device.Identifier
 
 
                                        Exit For
                                    End If
                                Next
 
-                               If Not receivedHeader Then
+                               If Not found Then
 
-                                   ' Counts scans in a row that miss the default status. Misses 1
-                                   ' to 3 refresh the ticks. The fourth miss zeroes them and
-                                   ' replaces the port.
-                                   StatusCache._refreshIntervalMs += 1
+                                   ' Counts scans in a row that miss the wanted description.
+                                   ' Misses 1 to 3 refresh the ticks. The fourth miss zeroes them
+                                   ' and replaces the port.
+                                   StatusCache._missCount += 1
 
-                                   If StatusCache._refreshIntervalMs > 3 Then
+                                   If StatusCache._missCount > 3 Then
                                        StatusCache._lastRefreshTicks = 0
-                                       StatusCache._currentPort = (StringTable.GetString153())
+                                       StatusCache._currentPort = StringTable.GetString153()
                                        Exit Sub
                                    End If
 

@@ -25,17 +25,17 @@ Public Class DeviceTests
         Using responder As New DeviceResponder("$PRM,/dev/ttyUSB5," & _wanted & ",board,")
             Watchdog.Start()
             Assert.True(PumpUntil(Function() StatusCache.CurrentPort() = "/dev/ttyUSB5", 20000))
-            Assert.True(StatusCache.IsStale())
+            Assert.True(StatusCache.IsDevicePresent())
 
             responder.Answers = {}
-            Assert.True(PumpUntil(Function() StatusCache._refreshIntervalMs = 1, 20000))
+            Assert.True(PumpUntil(Function() StatusCache._missCount = 1, 20000))
             Assert.Equal("/dev/ttyUSB5", StatusCache.CurrentPort())
-            Assert.True(StatusCache.IsStale())
+            Assert.True(StatusCache.IsDevicePresent())
 
             Assert.True(PumpUntil(Function() StatusCache.CurrentPort() = "", 60000))
-            Assert.Equal(4, StatusCache._refreshIntervalMs)
+            Assert.Equal(4, StatusCache._missCount)
             Assert.Equal(0, StatusCache._lastRefreshTicks)
-            Assert.False(StatusCache.IsStale())
+            Assert.False(StatusCache.IsDevicePresent())
         End Using
     End Sub
 

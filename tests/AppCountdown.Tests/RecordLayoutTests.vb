@@ -22,14 +22,14 @@ Public Class RecordLayoutTests
         Try
             StatusCache._currentPort = "/dev/ttyUSB9"
             StatusCache._lastRefreshTicks = 0
-            Assert.False(StatusCache.IsStale())
+            Assert.False(StatusCache.IsDevicePresent())
             StatusCache._lastRefreshTicks = DateTime.Now.Ticks
-            Assert.True(StatusCache.IsStale())
+            Assert.True(StatusCache.IsDevicePresent())
             StatusCache._lastRefreshTicks = DateTime.Now.AddSeconds(-60).Ticks
-            Assert.False(StatusCache.IsStale())
+            Assert.False(StatusCache.IsDevicePresent())
             StatusCache._lastRefreshTicks = DateTime.Now.Ticks
             StatusCache._currentPort = ""
-            Assert.False(StatusCache.IsStale())
+            Assert.False(StatusCache.IsDevicePresent())
         Finally
             StatusCache._lastRefreshTicks = 0
         End Try

@@ -33,7 +33,7 @@ Public Class StartTests
             Assert.True(PumpUntil(Function() splash.IsDisposed, 10000))
             Assert.Equal(1, responder.Queries)
             Assert.Equal("/dev/ttyUSB6", StatusCache.CurrentPort())
-            Assert.True(StatusCache.IsStale())
+            Assert.True(StatusCache.IsDevicePresent())
             Assert.True(Program.Forms.MainForm.Visible)
         End Using
     End Sub
