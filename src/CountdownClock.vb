@@ -26,22 +26,22 @@ Class CountdownClock
     Private EndTime As Date
 
     '色関連
-    Private HighlightColors() As Integer 'ハイライト秒数
-    Private HighlightColorArray() As Color 'ハイライト色配列
-    Private BackColorSSNW As Color 'ベース色
-    Private AlertColorSS As Color 'アラート時色
-    Private HighlightActive As Boolean = False 'ハイライト有効
+    Private StepDurations() As Integer 'ハイライト秒数
+    Private StepColors() As Color 'ハイライト色配列
+    Private BaseColor As Color 'ベース色
+    Private ReachedColor As Color 'アラート時色
+    Private ColorsEnabled As Boolean = False 'ハイライト有効
 
     'サブタイトル
-    Private SubtitleCT As String
-    Private SubtitleST As String
+    Private TitleText As String
+    Private MessageText As String
     Private MessageIndex As Integer
 
     'オフセット
     Private beforeSec As Integer
     Private afterSec As Integer
 
-    Private DefaultFeedTime As String
+    Private FinalText As String
     Friend _showHundredths As Boolean = False
     Private AlarmStatus As Color = Color.GreenYellow
     Private CueTimeOne As Date
@@ -50,30 +50,30 @@ Class CountdownClock
     Private CueOneEnabled As Boolean
     Private CueTwoEnabled As Boolean
     Private CueThreeEnabled As Boolean
-    Private SoundSSBellEnabled As Boolean
+    Private PlayCueSounds As Boolean
     Private AlarmSounded As Boolean = False
-    Private PrevCurrentTimeStr As String = StringTable.GetString153()
-    Private PrevFeedTimeStr As String = StringTable.GetString153()
+    Private PrevClockText As String = StringTable.GetString153()
+    Private PrevDisplayText As String = StringTable.GetString153()
 
     Friend _isRunning As Boolean = False
     Friend _intervalSeconds As Integer
     Friend _nowTicks As Long
     Friend _nowText As String = StringTable.GetString686()
     Friend _currentTarget As Long
-    Friend _remainingText As String = StringTable.GetString503()
+    Friend _targetText As String = StringTable.GetString503()
     Friend _windowStart As Long
     Friend _windowEnd As Long
     Friend _windowStartText As String = StringTable.GetString503()
     Friend _spareTicks As Long
     Friend _displayText As String = StringTable.GetString501()
     Friend _currentColor As Color = Color.White
-    Private AlarmChangeCount As Integer = 0
+    Private BellSecond As Integer = 0
 
     Friend Sub StartWorker()
         ' The loop runs until Stop is called. Each StartWorker call starts another loop over the
         ' same fields.
-        Dim ct = New Thread(AddressOf CheckTime) With {.Priority = ThreadPriority.AboveNormal}
-        ct.Start()
+        Dim worker = New Thread(AddressOf Run) With {.Priority = ThreadPriority.AboveNormal}
+        worker.Start()
     End Sub
     Friend Sub [Stop]()
         StopThread = True
@@ -81,39 +81,39 @@ Class CountdownClock
 
     Friend Sub SetIntervalSeconds(vpos As Integer)
         _intervalSeconds = vpos
-        ' FeedTime stays False until an interval is set. The value must be positive, because
-        ' CalculateSetTime divides by it.
+        ' IsInWindow stays False until an interval is set. The value must be positive, because
+        ' UpdateTarget divides by it.
         _isRunning = True
     End Sub
     Friend Sub Reset()
         _isRunning = False
         _currentTarget = 0
-        _remainingText = StringTable.GetString503()
+        _targetText = StringTable.GetString503()
         _windowStart = 0
         _windowEnd = 0
         _windowStartText = StringTable.GetString503()
     End Sub
 
     Friend Sub SetColorsEnabled(s As Boolean)
-        HighlightActive = s
+        ColorsEnabled = s
     End Sub
     Friend Sub SetStepDurations(hl As Integer())
-        HighlightColors = hl
+        StepDurations = hl
     End Sub
     Friend Sub SetStepColors(cl As Color())
-        HighlightColorArray = cl
+        StepColors = cl
     End Sub
     Friend Sub SetBaseColor(cl As Color)
-        BackColorSSNW = cl
+        BaseColor = cl
     End Sub
     Friend Sub SetReachedColor(cl As Color)
-        AlertColorSS = cl
+        ReachedColor = cl
     End Sub
     Friend Sub SetTitle(cl As String)
-        SubtitleCT = cl
+        TitleText = cl
     End Sub
     Friend Sub SetMessage(cl As String)
-        SubtitleST = cl
+        MessageText = cl
     End Sub
     Friend Sub SetAlignToStart(cl As Boolean)
         AlignToStart = cl
@@ -139,7 +139,7 @@ Class CountdownClock
     Friend Sub SetFinalText(cl As String)
         ' The padding width is read by name from the current idle text, so it depends on
         ' _showHundredths at the time of this call.
-        DefaultFeedTime = cl.PadRight(CInt(CallByName(FeedTimeStr(), StringTable.GetString687(), CallType.Get)))
+        FinalText = cl.PadRight(CInt(CallByName(IdleText(), StringTable.GetString687(), CallType.Get)))
     End Sub
     Friend Sub SetShowHundredths(cl As Boolean)
         _showHundredths = cl
@@ -163,144 +163,144 @@ Class CountdownClock
         CueThreeEnabled = cl
     End Sub
     Friend Sub SetPlayCueSounds(cl As Boolean)
-        SoundSSBellEnabled = cl
+        PlayCueSounds = cl
     End Sub
-    Private Function FeedTimeStr() As Object
+    Private Function IdleText() As Object
         If Not _showHundredths Then Return StringTable.GetString501()
         Return StringTable.GetString688()
     End Function
 
-    Private Sub CheckTime()
+    Private Sub Run()
         While Not StopThread
-            CurrentTime()
-            ' Each FeedTime call reruns CalculateSetTime. syuuryou keeps the first result for the
+            ReadClock()
+            ' Each IsInWindow call reruns UpdateTarget. inWindow keeps the first result for the
             ' subtitle and sleep decisions below.
-            Dim syuuryou = FeedTime()
+            Dim inWindow = IsInWindow()
 
-            If FeedTime() Then
+            If IsInWindow() Then
                 If Not AlarmSounded Then
-                    ' CloseSS is sent only on the first pass inside a window.
-                    CloseSS()
+                    ' The clear text is sent only on the first pass inside a window.
+                    SendClear()
                 End If
 
-                LiveAlarmCount()
+                UpdateCountdown()
 
                 AlarmSounded = True
             Else
-                _displayText = FeedTimeStr()
+                _displayText = IdleText()
 
                 AlarmSounded = False
-                IstimeVisible(True)
+                SendDisplayText(True)
             End If
 
-            If Not syuuryou Or SubtitleST <> SubtitleCT Then
-                CheckTimerSub()
+            If Not inWindow Or MessageText <> TitleText Then
+                SendClockText()
             End If
 
             ' Inside a window the loop polls every 1 ms so the tenths stay current. Otherwise it
             ' polls every 15 ms.
-            Thread.Sleep(If(syuuryou, 1, 15))
+            Thread.Sleep(If(inWindow, 1, 15))
         End While
     End Sub
 
-    Private Sub CurrentTime()
+    Private Sub ReadClock()
         Dim nowTime = DateTime.Now
         _nowTicks = nowTime.Ticks
         _nowText = nowTime.ToString(StringTable.GetString689())
     End Sub
 
-    Private Function FeedTime() As Boolean
+    Private Function IsInWindow() As Boolean
         If Not _isRunning Then Return False
-        CalculateSetTime()
+        UpdateTarget()
 
         Dim currentTick = _nowTicks
         Return _windowStart <= currentTick And currentTick <= _windowEnd
     End Function
 
-    Private Sub CheckTimerSub()
-        If Not PrevCurrentTimeStr = _nowText Then
-            PrevCurrentTimeStr = _nowText
+    Private Sub SendClockText()
+        If Not PrevClockText = _nowText Then
+            PrevClockText = _nowText
 
             If StatusCache.IsDevicePresent() Then
-                SerialPortService.GetInstance().Enqueue(SubtitleCT & MessageIndex & healthSuntitleSub() & _nowText, SerialPortService.WritePriority.Droppable)
+                SerialPortService.GetInstance().Enqueue(TitleText & MessageIndex & ClockColorTag() & _nowText, SerialPortService.WritePriority.Droppable)
             Else
-                SerialPortService.GetInstance().Enqueue(SubtitleCT & MessageIndex & StringTable.GetString690(), SerialPortService.WritePriority.Droppable)
+                SerialPortService.GetInstance().Enqueue(TitleText & MessageIndex & StringTable.GetString690(), SerialPortService.WritePriority.Droppable)
             End If
 
         End If
     End Sub
 
-    Private Sub LiveAlarmCount()
+    Private Sub UpdateCountdown()
         Dim currentTick = _nowTicks
         ' The window starts beforeSec before the target, so this tick equals the target. With a
         ' target of 12:00:00 and a lead of 10 s, the window starts at 11:59:50 and the alarm tick
         ' is 12:00:00.
-        Dim calculateAlarmTick = _windowStart + beforeSec * HNS_TO_S
+        Dim alarmTick = _windowStart + beforeSec * HNS_TO_S
 
         Dim alarmEndFlag As Boolean = False
-        If currentTick >= calculateAlarmTick Then
+        If currentTick >= alarmTick Then
             ' -1 marks the final bell as played, so it rings once per window.
-            If AlarmChangeCount <> -1 And SoundSSBellEnabled Then
-                SoundSSBell()
-                AlarmChangeCount = -1
+            If BellSecond <> -1 And PlayCueSounds Then
+                SoundHighBell()
+                BellSecond = -1
             End If
 
-            _displayText = DefaultFeedTime
+            _displayText = FinalText
 
             alarmEndFlag = True
         Else
-            Dim sa = calculateAlarmTick - currentTick
+            Dim remaining = alarmTick - currentTick
             ' Integer division gives whole seconds: 2.7 s gives 2. The low bell therefore rings
             ' once each time this count changes.
-            Dim sec = sa \ HNS_TO_S
+            Dim sec = remaining \ HNS_TO_S
 
-            If AlarmChangeCount <> sec And SoundSSBellEnabled Then
+            If BellSecond <> sec And PlayCueSounds Then
                 SoundLowBell()
-                AlarmChangeCount = CInt(sec)
+                BellSecond = CInt(sec)
             End If
 
             If _showHundredths Then
                 ' 9,990,000 ticks is 0.999 s, so 2.5 s remaining is formatted as 3.499 s.
-                _displayText = New Date(sa + 9990000).ToString(StringTable.GetString691())
+                _displayText = New Date(remaining + 9990000).ToString(StringTable.GetString691())
             Else
-                _displayText = New Date(sa).ToString(StringTable.GetString692())
+                _displayText = New Date(remaining).ToString(StringTable.GetString692())
             End If
         End If
 
-        IstimeVisible(alarmEndFlag)
+        SendDisplayText(alarmEndFlag)
     End Sub
 
     Private Sub SoundLowBell()
         My.Computer.Audio.Play(StringTable.GetString693())
     End Sub
-    Private Sub SoundSSBell()
+    Private Sub SoundHighBell()
         My.Computer.Audio.Play(StringTable.GetString694())
     End Sub
 
-    Private Sub IstimeVisible(finish As Boolean)
-        If Not PrevFeedTimeStr = _displayText Then
-            PrevFeedTimeStr = _displayText
+    Private Sub SendDisplayText(finish As Boolean)
+        If Not PrevDisplayText = _displayText Then
+            PrevDisplayText = _displayText
 
-            If finish Then CloseSS()
-            CloseSSHighlight()
+            If finish Then SendClear()
+            UpdateColor()
 
             If StatusCache.IsDevicePresent() Then
                 ' The final text is enqueued with priority value 0 and other countdown texts with
                 ' 1.
-                SerialPortService.GetInstance().Enqueue(SubtitleST & MessageIndex & healthSuntitleMain() & _displayText, CType(If(_displayText = DefaultFeedTime, 0, 1), SerialPortService.WritePriority))
+                SerialPortService.GetInstance().Enqueue(MessageText & MessageIndex & CountdownColorTag() & _displayText, CType(If(_displayText = FinalText, 0, 1), SerialPortService.WritePriority))
             Else
-                SerialPortService.GetInstance().Enqueue(SubtitleST & MessageIndex & StringTable.GetString690(), SerialPortService.WritePriority.Droppable)
+                SerialPortService.GetInstance().Enqueue(MessageText & MessageIndex & StringTable.GetString690(), SerialPortService.WritePriority.Droppable)
             End If
         End If
     End Sub
 
-    Private Function healthSuntitleMain()
-        If Not HighlightActive Then Return StringTable.GetString153()
+    Private Function CountdownColorTag()
+        If Not ColorsEnabled Then Return StringTable.GetString153()
         Return StringTable.GetString695() + _currentColor.ToArgb().ToString(StringTable.GetString696()).Substring(2) + StringTable.GetString697()
     End Function
 
-    Private Sub CloseSSHighlight()
-        If Not HighlightActive Then
+    Private Sub UpdateColor()
+        If Not ColorsEnabled Then
             _currentColor = Color.White
             Return
         End If
@@ -310,41 +310,41 @@ Class CountdownClock
         If _windowStart <= currentTick And currentTick <= _windowEnd Then
             Dim alarmTick = _windowStart + beforeSec * HNS_TO_S
 
-            Dim chColor = BackColorSSNW
+            Dim stepColor = BaseColor
 
             If currentTick >= alarmTick Then
-                chColor = AlertColorSS
+                stepColor = ReachedColor
             Else
-                Dim ga = alarmTick - currentTick
+                Dim gap = alarmTick - currentTick
                 ' The scan runs from the last entry to the first, and the first threshold that
                 ' covers the gap wins. With {30, 10, 5} and 7 s left, 5 fails and 10 matches.
-                ' HighlightColorArray needs at least as many entries as HighlightColors.
-                For cg = HighlightColors.Count - 1 To 0 Step -1
-                    Dim pg = HighlightColors(cg) * HNS_TO_S
-                    If ga <= pg Then
-                        chColor = HighlightColorArray(cg)
+                ' StepColors needs at least as many entries as StepDurations.
+                For i = StepDurations.Count - 1 To 0 Step -1
+                    Dim threshold = StepDurations(i) * HNS_TO_S
+                    If gap <= threshold Then
+                        stepColor = StepColors(i)
                         Exit For
                     End If
                 Next
             End If
 
-            _currentColor = chColor
+            _currentColor = stepColor
         Else
             _currentColor = Color.White
         End If
     End Sub
 
-    Private Function healthSuntitleSub()
-        If Not HighlightActive Then Return StringTable.GetString153()
+    Private Function ClockColorTag()
+        If Not ColorsEnabled Then Return StringTable.GetString153()
 
         Return StringTable.GetString695() + Color.White.ToArgb().ToString(StringTable.GetString696()).Substring(2) + StringTable.GetString697()
     End Function
 
-    Private Sub CloseSS()
-        SerialPortService.GetInstance().Enqueue(SubtitleST & MessageIndex & StringTable.GetString698(), SerialPortService.WritePriority.Essential)
+    Private Sub SendClear()
+        SerialPortService.GetInstance().Enqueue(MessageText & MessageIndex & StringTable.GetString698(), SerialPortService.WritePriority.Essential)
     End Sub
 
-    Private Sub CalculateSetTime()
+    Private Sub UpdateTarget()
         Dim updateCurrentTime = _nowTicks
 
         ' Inside the window, the search starts at the window end, so _currentTarget already moves
@@ -354,15 +354,15 @@ Class CountdownClock
             updateCurrentTime = _windowEnd
         End If
 
-        Dim alarmTimeOld = _currentTarget
+        Dim previousTarget = _currentTarget
 
-        Dim nextFeedTime As Long
-        Dim retainTime = SettingTappable(updateCurrentTime)
+        Dim nextTarget As Long
+        Dim cueTarget = NextEnabledCue(updateCurrentTime)
         ' An enabled cue time overrides the interval. Cue times skip the StartTime and EndTime
         ' limits.
-        If retainTime > 0 Then
-            nextFeedTime = retainTime
-            _currentTarget = nextFeedTime
+        If cueTarget > 0 Then
+            nextTarget = cueTarget
+            _currentTarget = nextTarget
         Else
             'Feedが設定していない場合、現在の時刻を基に計算する
             Dim startTick = StartTime.Ticks
@@ -373,10 +373,10 @@ Class CountdownClock
             ' Counting from tick 0, or from StartTime when aligned: with a 60 s interval at 125 s,
             ' steps is 2, the next target is 180 s and stepStart is 120 s.
             Dim steps = Math.Truncate(updateCurrentTime / HNS_TO_S / interval)
-            nextFeedTime = CLng(Math.Ceiling((steps + 1) * interval) * HNS_TO_S)
+            nextTarget = CLng(Math.Ceiling((steps + 1) * interval) * HNS_TO_S)
             Dim stepStart = Math.Ceiling(steps * interval) * HNS_TO_S
             If AlignToStart Then
-                nextFeedTime += startTick
+                nextTarget += startTick
                 stepStart += startTick
                 updateCurrentTime += startTick
             End If
@@ -385,20 +385,20 @@ Class CountdownClock
             ' target.
             If stepStart >= updateCurrentTime Then
                 _currentTarget = CLng(stepStart)
-            ElseIf Not nextFeedTime = _currentTarget Then
-                _currentTarget = nextFeedTime
+            ElseIf Not nextTarget = _currentTarget Then
+                _currentTarget = nextTarget
             End If
 
             ' The target is pulled up to StartTime when aligned. Past EndTime it becomes 0 when
             ' limited.
-            _currentTarget = FeedFired(_currentTarget)
-            _currentTarget = FeedRLimited(_currentTarget)
+            _currentTarget = PullUpToStart(_currentTarget)
+            _currentTarget = DropPastEnd(_currentTarget)
 
             ' 0 means there is no target. The window is left unchanged, and the texts are cleared
             ' only when the target changed.
             If _currentTarget <= 0 Then
-                If alarmTimeOld <> _currentTarget Then
-                    _remainingText = StringTable.GetString503()
+                If previousTarget <> _currentTarget Then
+                    _targetText = StringTable.GetString503()
                     _windowStartText = StringTable.GetString503()
                 End If
                 Return
@@ -416,50 +416,50 @@ Class CountdownClock
             _windowStart = nextAlarmStatusStartTimeTick
             _windowEnd = nextAlarmStatusEndTimeTick
 
-            _remainingText = New Date(_currentTarget).ToString(StringTable.GetString699())
+            _targetText = New Date(_currentTarget).ToString(StringTable.GetString699())
             _windowStartText = New Date(_windowStart).ToString(StringTable.GetString699())
         Else
-            _remainingText = StringTable.GetString503()
+            _targetText = StringTable.GetString503()
             _windowStartText = StringTable.GetString503()
         End If
 
-        _remainingText = New Date(_currentTarget).ToString(StringTable.GetString699())
+        _targetText = New Date(_currentTarget).ToString(StringTable.GetString699())
     End Sub
 
-    Private Function SettingTappable(nowTick As Long) As Long
-        Dim listRetain = {CueTimeOne.Ticks, CueTimeTwo.Ticks, CueTimeThree.Ticks}
-        Dim listRetainChoose = {CueOneEnabled, CueTwoEnabled, CueThreeEnabled}
-        Dim listRetainCount = 0
+    Private Function NextEnabledCue(nowTick As Long) As Long
+        Dim cueTicks = {CueTimeOne.Ticks, CueTimeTwo.Ticks, CueTimeThree.Ticks}
+        Dim cueEnabled = {CueOneEnabled, CueTwoEnabled, CueThreeEnabled}
+        Dim cueIndex = 0
 
-        For Each boke In listRetain
-            ' listRetainCount pairs each cue with its enabled flag. The first enabled cue in order
+        For Each cueTick In cueTicks
+            ' cueIndex pairs each cue with its enabled flag. The first enabled cue in order
             ' One, Two, Three that is not yet past is returned, not the earliest.
-            If boke >= nowTick And listRetainChoose(listRetainCount) Then
-                Return boke
+            If cueTick >= nowTick And cueEnabled(cueIndex) Then
+                Return cueTick
             End If
-            listRetainCount += 1
+            cueIndex += 1
         Next
 
         Return 0
     End Function
 
-    Private Function FeedFired(nowTime As Long) As Object
-        If Not AlignToStart Then Return nowTime
-        Dim AlertTimeTick = StartTime.Ticks
+    Private Function PullUpToStart(target As Long) As Object
+        If Not AlignToStart Then Return target
+        Dim startTick = StartTime.Ticks
 
-        If AlertTimeTick <= nowTime Then
-            Return nowTime
+        If startTick <= target Then
+            Return target
         End If
 
-        Return AlertTimeTick
+        Return startTick
     End Function
 
-    Private Function FeedRLimited(nowTime As Long) As Object
-        If Not LimitToEnd Then Return nowTime
-        Dim AlertTimeTick = EndTime.Ticks
+    Private Function DropPastEnd(target As Long) As Object
+        If Not LimitToEnd Then Return target
+        Dim endTick = EndTime.Ticks
 
-        If nowTime <= AlertTimeTick Then
-            Return nowTime
+        If target <= endTick Then
+            Return target
         End If
 
         Return 0L
