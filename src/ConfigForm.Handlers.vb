@@ -8,7 +8,7 @@ Partial Friend Class ConfigForm
     ''' Hands the message to the shared serial service queue with Essential priority; nothing here
     ''' writes to the port itself.
     ''' </summary>
-    Private Sub ApplyFilePath(message As String)
+    Private Sub SendToBoard(message As String)
         SerialPortService.GetInstance().Enqueue(message, SerialPortService.WritePriority.Essential)
     End Sub
 

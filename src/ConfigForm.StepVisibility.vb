@@ -78,11 +78,11 @@ Partial Friend Class ConfigForm
         ItemText6.Visible = False
         ItemText7.Visible = False
 
-        ' Any exception from ApplyFilePath is caught, and the visibility rules still run
+        ' Any exception from SendToBoard is caught, and the visibility rules still run
         ' afterwards. MessageBox.Show is modal, so every field stays hidden while the notice is
         ' open and reappears once it is closed. The notice shows again on each call that fails.
         Try
-            ApplyFilePath(StringTable.GetString354())
+            SendToBoard(StringTable.GetString354())
         Catch ex As Exception
             MessageBox.Show(StringTable.GetString355(), StringTable.GetString356(), MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try

@@ -24,7 +24,7 @@ Friend Class CountdownTimer
     Friend HighColor As Color
     Friend MidColor As Color
     Friend LowColor As Color
-    Friend Delegate Sub DisplayUpdateHandler(p0 As String, p1 As Boolean, p2 As Color)
+    Friend Delegate Sub DisplayUpdateHandler(text As String, finished As Boolean, color As Color)
     Friend UpdateCallback As DisplayUpdateHandler
 
     Private _stopwatch As Stopwatch
@@ -36,9 +36,8 @@ Friend Class CountdownTimer
         '表示更新スレッドの開始
         If Validate() Then
             _stopRequested = False
-            Dim worker As New Thread(AddressOf Run)
-            _workerThread = worker
-            worker.Start()
+            _workerThread = New Thread(AddressOf Run)
+            _workerThread.Start()
         End If
     End Sub
 
@@ -92,11 +91,10 @@ Friend Class CountdownTimer
                     End If
                 ElseIf remainingSeconds <> lastShown Then
                     lastShown = CInt(remainingSeconds)
-                    ColorFor(CInt(remainingSeconds))
                     Dim text As String
 
                     If remainingSeconds >= 10.0 Then
-                        text = If(CStr(remainingSeconds), StringTable.GetString153())
+                        text = CStr(remainingSeconds)
                     Else
                         text = StringTable.GetString383() & CStr(remainingSeconds)
                     End If

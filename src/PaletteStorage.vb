@@ -38,7 +38,7 @@ Friend Class PaletteStorage
     ''' </summary>
     ''' <param name="fnm">ïŋ―tïŋ―@ïŋ―Cïŋ―ïŋ―ïŋ―ïŋ―.</param>
     ''' <returns>ïŋ―tïŋ―@ïŋ―Cïŋ―ïŋ―ïŋ―ïŋ―.</returns>
-    Private Function getSafizeFileName(ByVal fnm As String)
+    Private Function getSafeFileName(ByVal fnm As String)
         ' Each character the file system rejects becomes an underscore, so different names can end
         ' up as the same file.
         For Each ic In IO.Path.GetInvalidFileNameChars()
@@ -54,8 +54,7 @@ Friend Class PaletteStorage
     Friend Sub LoadPalettes(ByRef result As List(Of PaletteEntry))
         ' The list is rebuilt from disk, and any entries passed in are discarded.
         result.Clear()
-        Dim fnms = getDiagramConfigDirPath()
-        For Each fnm In IO.Directory.EnumerateFiles(fnms)
+        For Each fnm In IO.Directory.EnumerateFiles(getDiagramConfigDirPath())
             If IO.Path.GetExtension(fnm) = StringTable.GetString141() Then
                 'ïŋ―tïŋ―@ïŋ―Cïŋ―ïŋ―ïŋ―Ė“ïŋ―ïŋ―eïŋ―ïŋ―ÇÝïŋ―ïŋ―Üïŋ―.
                 Dim reader As Xml.XmlTextReader = Nothing
@@ -88,7 +87,7 @@ Friend Class PaletteStorage
     ''' <param name="name">ïŋ―ÝIDïŋ―^ïŋ―ïŋ―ïŋ―Cïŋ―ïŋ―ïŋ―ïŋ―.</param>
     ''' <returns>ïŋ―ïŋ―ïŋ―ïŋ―eïŋ―Ý‚ÌAïŋ―Ė‰æïŋ―Bïŋ―ïŋ―ïŋ―ïŋ―ïŋ―ïŋ―ïŋ―Fïŋ―ïŋ―ïŋ―Ýïŋ―.</returns>
     Friend Function ReadColorGrid(ByVal name As String) As Color(,)
-        ' The name is the file identifier (PaletteEntry.FilePath), not the display name.
+        ' The name is the file identifier (PaletteEntry.FileId), not the display name.
         Dim fp = getDiagramConfigFilePath(name)
         Dim reader As Xml.XmlTextReader = Nothing
         Try
@@ -127,7 +126,7 @@ Friend Class PaletteStorage
     ''' force skips the prompt.
     ''' </summary>
     Friend Function SavePalette(ByVal name As String, cc As Color(,), Optional force As Boolean = False)
-        Dim nm As String = getSafizeFileName(name)
+        Dim nm As String = getSafeFileName(name)
         Dim fp = IO.Path.Combine(getDiagramConfigDirPath(), nm & StringTable.GetString141())
         If Not force AndAlso IO.File.Exists(fp) Then
             ' The default button is No, so pressing Enter keeps the existing file.
@@ -177,7 +176,7 @@ Friend Class PaletteStorage
 
     Friend Sub DeletePalette(c As PaletteEntry)
         ' Takes the entry's file identifier, not its display name.
-        IO.File.Delete(getDiagramConfigFilePath(c.FilePath))
+        IO.File.Delete(getDiagramConfigFilePath(c.FileId))
     End Sub
 
     ''' <summary>
@@ -185,11 +184,11 @@ Friend Class PaletteStorage
     ''' </summary>
     Friend Class PaletteEntry
         Friend Property Name As String
-        Friend Property FilePath As String
+        Friend Property FileId As String
 
         Friend Sub New(nm As String, id As String)
             Me.Name = nm
-            Me.FilePath = id
+            Me.FileId = id
         End Sub
 
         Friend Shared Function CompareNames(x As PaletteEntry, y As PaletteEntry)

@@ -21,7 +21,7 @@ Public Class PaletteStorageTests
         Dim id = storage.SavePalette("Test a/b", Grid(), True)
         Assert.Equal("Test a_b", id)
 
-        Dim entry = Layouts(storage).Single(Function(e) e.FilePath = id)
+        Dim entry = Layouts(storage).Single(Function(e) e.FileId = id)
         Assert.Equal("Test a/b", entry.Name)
         Dim cells = storage.ReadColorGrid(id)
         Assert.Equal(2, cells.GetUpperBound(0))
@@ -30,7 +30,7 @@ Public Class PaletteStorageTests
         Assert.Equal(Grid()(2, 1).ToArgb(), cells(2, 1).ToArgb())
 
         storage.DeletePalette(entry)
-        Assert.DoesNotContain(Layouts(storage), Function(e) e.FilePath = id)
+        Assert.DoesNotContain(Layouts(storage), Function(e) e.FileId = id)
     End Sub
 
     <Fact>
@@ -40,7 +40,7 @@ Public Class PaletteStorageTests
         File.WriteAllText(Path.Combine(_folder, "outside.layout"),
                           "<Layout name=""outside"" width=""1"" height=""1""><Cell color=""#FFFF0000"" x=""1"" y=""0"" /></Layout>")
         Try
-            Dim ids = Layouts(storage).Select(Function(e) e.FilePath).ToList()
+            Dim ids = Layouts(storage).Select(Function(e) e.FileId).ToList()
             Assert.DoesNotContain("broken", ids)
             Assert.Contains("outside", ids)
             Assert.Null(storage.ReadColorGrid("outside"))
