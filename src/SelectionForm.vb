@@ -558,7 +558,7 @@ Class SelectionForm
     ''' UI thread, which is why the controls can be read after it.
     ''' </summary>
     Private Async Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim _sessionId As Integer
+        Dim sessionId As Integer
         ' The fresh Entry is keyed by the serial text currently shown in the header. It is
         ' stored before RecordStore.Initialize runs and before any command is sent.
         RecordStore.Entries(LabelSn.Text) = New Entry()
@@ -569,24 +569,24 @@ Class SelectionForm
         Try
             ' The session id is read once, so all three commands carry the same id even if the
             ' setting changes during the delays.
-            _sessionId = SettingsAccess.Settings.SessionId
+            sessionId = SettingsAccess.Settings.SessionId
             ' Commands are sent in a fixed order: mode, then offset, then line. Each one is
             ' prefix, session id, selected value, separator, serial, terminator. If a list is
             ' empty, SelectedValue is Nothing, and the & operator turns that into an empty
             ' string, so the command goes out without a value.
-            SendCommand(StringTable.GetString708() & _sessionId & ComboBoxMode.SelectedValue & StringTable.GetString709() & (LabelSn.Text & StringTable.GetString178()))
+            SendCommand(StringTable.GetString708() & sessionId & ComboBoxMode.SelectedValue & StringTable.GetString709() & (LabelSn.Text & StringTable.GetString178()))
             ' This gives a one-second gap between enqueuing the mode command and the offset
             ' command. The whole click therefore takes about two seconds before the progress
             ' bar is reset.
             Await Task.Delay(1000)
             ' The offset value is taken when this line runs, after the first delay. A
             ' selection changed during that second is the one that gets sent.
-            SendCommand(StringTable.GetString710() & _sessionId & ComboBoxOffset.SelectedValue & StringTable.GetString709() & (LabelSn.Text & StringTable.GetString178()))
+            SendCommand(StringTable.GetString710() & sessionId & ComboBoxOffset.SelectedValue & StringTable.GetString709() & (LabelSn.Text & StringTable.GetString178()))
             Await Task.Delay(1000)
 
             ' The line value is read only after both delays, so it reflects the selection at
             ' that moment.
-            SendCommand(StringTable.GetString711() & _sessionId & ComboBoxLine.SelectedValue & StringTable.GetString709() & (LabelSn.Text & StringTable.GetString178()))
+            SendCommand(StringTable.GetString711() & sessionId & ComboBoxLine.SelectedValue & StringTable.GetString709() & (LabelSn.Text & StringTable.GetString178()))
         Catch ex As Exception
             MessageBox.Show(StringTable.GetString355(), StringTable.GetString356(), MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
